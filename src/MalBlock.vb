@@ -8,8 +8,15 @@ Public Class MalBlock
         Me.Label1.Text = "Blocking..."
         Me.Label2.Text = "Blocking malicious websites..."
         ' Appends to the system hosts file. Writing there needs administrator rights, so without
-        ' them this call throws and the remaining steps of Load do not run.
-        Dim s As IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(Environment.SystemDirectory + "\drivers\etc\hosts", True)
+        ' them this call throws: the labels then report the failure and Load stops.
+        Dim s As IO.StreamWriter
+        Try
+            s = My.Computer.FileSystem.OpenTextFileWriter(Environment.SystemDirectory + "\drivers\etc\hosts", True)
+        Catch ex As Exception
+            Me.Label1.Text = "Failed!"
+            Me.Label2.Text = ex.Message
+            Return
+        End Try
         ' WriteLine of a NewLine writes two line breaks, so the new entries start on a fresh line
         ' even when the file's last line has no trailing break.
         s.WriteLine(Environment.NewLine)

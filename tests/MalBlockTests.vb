@@ -45,15 +45,16 @@ Public Class MalBlockTests
     End Sub
 
     <Fact>
-    Public Sub BlockStopsWhereTheHostsFileCannotBeWritten()
+    Public Sub BlockReportsWhereTheHostsFileCannotBeWritten()
         ' A folder at the hosts file's path keeps it from being opened for writing, even as root.
         IO.Directory.CreateDirectory(hostsFile)
         Dim shown = Blocker()
 
         mainForm.Button1.PerformClick()
 
-        Assert.Equal("Blocking...", shown.Label1.Text)
-        Assert.Equal("Blocking malicious websites...", shown.Label2.Text)
+        Assert.True(shown.Visible)
+        Assert.Equal("Failed!", shown.Label1.Text)
+        Assert.Contains("hosts", shown.Label2.Text)
     End Sub
 
     <Fact>
